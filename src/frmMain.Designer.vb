@@ -24,7 +24,7 @@ Partial Class frmMain
     Private Sub InitializeComponent()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.DateiToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.AAAToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OeffnenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SpeichernToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BeendenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.InfoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -50,16 +50,16 @@ Partial Class frmMain
         '
         'DateiToolStripMenuItem
         '
-        Me.DateiToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AAAToolStripMenuItem, Me.SpeichernToolStripMenuItem, Me.BeendenToolStripMenuItem})
+        Me.DateiToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OeffnenToolStripMenuItem, Me.SpeichernToolStripMenuItem, Me.BeendenToolStripMenuItem})
         Me.DateiToolStripMenuItem.Name = "DateiToolStripMenuItem"
         Me.DateiToolStripMenuItem.Size = New System.Drawing.Size(46, 20)
         Me.DateiToolStripMenuItem.Text = "&Datei"
         '
-        'AAAToolStripMenuItem
+        'OeffnenToolStripMenuItem
         '
-        Me.AAAToolStripMenuItem.Name = "AAAToolStripMenuItem"
-        Me.AAAToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
-        Me.AAAToolStripMenuItem.Text = "Ö&ffnen"
+        Me.OeffnenToolStripMenuItem.Name = "OeffnenToolStripMenuItem"
+        Me.OeffnenToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.OeffnenToolStripMenuItem.Text = "Ö&ffnen"
         '
         'SpeichernToolStripMenuItem
         '
@@ -179,7 +179,7 @@ Partial Class frmMain
     Public WithEvents lb As System.Windows.Forms.ListBox
     Public WithEvents btnGerman As System.Windows.Forms.Button
     Public WithEvents btnEnglish As System.Windows.Forms.Button
-    Public WithEvents AAAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents OeffnenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents SpeichernToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents UeberToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents BeendenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -7,7 +7,7 @@ Public Class FrmMainTests
 
     Private Shared Function Texts(form As frmMain) As String()
         Return {form.Text, form.Label1.Text, form.Button1.Text, form.Button2.Text, form.Label2.Text,
-                form.DateiToolStripMenuItem.Text, form.AAAToolStripMenuItem.Text, form.SpeichernToolStripMenuItem.Text,
+                form.DateiToolStripMenuItem.Text, form.OeffnenToolStripMenuItem.Text, form.SpeichernToolStripMenuItem.Text,
                 form.BeendenToolStripMenuItem.Text, form.InfoToolStripMenuItem.Text, form.UeberToolStripMenuItem.Text,
                 Messages.MyFirstMessage}
     End Function
