@@ -12,7 +12,7 @@ Public Class frmMain
         Me.Close()
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGerman.Click
+    Private Sub btnGerman_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGerman.Click
         ' Each switch makes two calls, first with the form and then with the language name alone;
         ' btnEnglish repeats this with "English".
         NLocalizer.Translator.Translate("Deutsch", Me)
@@ -20,7 +20,7 @@ Public Class frmMain
 
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnglish.Click
+    Private Sub btnEnglish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnglish.Click
         NLocalizer.Translator.Translate("English", Me)
         NLocalizer.Translator.Translate("English")
     End Sub
